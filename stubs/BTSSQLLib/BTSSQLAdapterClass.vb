@@ -34,7 +34,8 @@ Public Class BTSSQLAdapterClass
   End Function
 
   Public Sub DeleteJob(ByVal job As String)
-    Remove(Find("Job", JobRow(job)("Name")), Find("Routing", job), Find("Property", job))
+    JobMustExist(job)
+    Remove(Find("Job", job), Find("Routing", job), Find("Property", job))
   End Sub
 
   Public Sub DeleteAllJobs()
@@ -43,7 +44,7 @@ Public Class BTSSQLAdapterClass
   End Sub
 
   Public Sub CreateRouting(ByVal job As String, ByVal routing As String, ByVal channelName As String, ByVal envelopeName As String, ByVal sourceQualifier As String, ByVal sourceID As String, ByVal destinationQualifier As String, ByVal destinationID As String, ByVal openness As Integer)
-    JobRow(job)
+    JobMustExist(job)
     If routing = "" Then Throw New Exception("The routing name is empty.")
     If Find("Routing", job, routing).Count > 0 Then Throw New Exception("Routing '" & routing & "' exists already on job '" & job & "'.")
     store.Tables("Routing").Rows.Add(job, routing)
@@ -52,21 +53,22 @@ Public Class BTSSQLAdapterClass
   End Sub
 
   Public Function GetRoutingCount(ByVal job As String) As Integer
-    JobRow(job)
+    JobMustExist(job)
     Return Find("Routing", job).Count
   End Function
 
   Public Function GetRoutingName(ByVal job As String, ByVal index As Integer) As String
-    JobRow(job)
+    JobMustExist(job)
     Return Item(Find("Routing", job), index, "Routing index " & index & " is out of range.")("Name")
   End Function
 
   Public Sub DeleteRouting(ByVal job As String, ByVal routing As String)
-    Remove(Find("Routing", job, RoutingRow(job, routing)("Name")), Find("Property", job, routing))
+    RoutingMustExist(job, routing)
+    Remove(Find("Routing", job, routing), Find("Property", job, routing))
   End Sub
 
   Public Sub DeleteAllRoutings(ByVal job As String)
-    JobRow(job)
+    JobMustExist(job)
     Remove(Find("Routing", job), Find("Property", job).FindAll(Function(row) row("Routing") <> ""))
   End Sub
 
@@ -129,12 +131,12 @@ Public Class BTSSQLAdapterClass
   End Sub
 
   Private Function GetProperty(ByVal job As String, ByVal routing As String, ByVal name As String) As String
-    If routing = "" Then JobRow(job) Else RoutingRow(job, routing)
+    If routing = "" Then JobMustExist(job) Else RoutingMustExist(job, routing)
     Return Item(Find("Property", job, routing, name), 0, "Property '" & name & "' is not set.")("Value")
   End Function
 
   Private Sub SetProperty(ByVal job As String, ByVal routing As String, ByVal name As String, ByVal value As Object)
-    If routing = "" Then JobRow(job) Else RoutingRow(job, routing)
+    If routing = "" Then JobMustExist(job) Else RoutingMustExist(job, routing)
     Put(job, routing, name, value)
   End Sub
 
@@ -153,14 +155,14 @@ Public Class BTSSQLAdapterClass
     Save()
   End Sub
 
-  Private Function JobRow(ByVal job As String) As DataRow
-    Return Item(Find("Job", job), 0, "Job '" & job & "' does not exist.")
-  End Function
+  Private Sub JobMustExist(ByVal job As String)
+    Item(Find("Job", job), 0, "Job '" & job & "' does not exist.")
+  End Sub
 
-  Private Function RoutingRow(ByVal job As String, ByVal routing As String) As DataRow
-    JobRow(job)
-    Return Item(Find("Routing", job, routing), 0, "Routing '" & routing & "' does not exist on job '" & job & "'.")
-  End Function
+  Private Sub RoutingMustExist(ByVal job As String, ByVal routing As String)
+    JobMustExist(job)
+    Item(Find("Routing", job, routing), 0, "Routing '" & routing & "' does not exist on job '" & job & "'.")
+  End Sub
 
   ''' <summary>
   ''' The row at index, or else an Exception with the message.
