@@ -31,6 +31,10 @@ Public Class Form1Tests
     Return form.Controls.Find(name, True)(0)
   End Function
 
+  Private Function Items(ByVal comboBox As String) As IEnumerable(Of String)
+    Return CType(Find(comboBox), ComboBox).Items.Cast(Of String)()
+  End Function
+
   ''' <summary>
   ''' Presses a button of the form and answers what it opens until the click returns: a message box
   ''' is read and closed, any other dialog is handed to answer and closed if answer leaves it open.
@@ -92,7 +96,7 @@ Public Class Form1Tests
     CreateRouting("R2")
     Reopen()
     Assert.Equal("Job A", Find("m_cbJobList").Text)
-    Assert.Equal({"R1", "R2"}, CType(Find("m_cbRoutingList"), ComboBox).Items.Cast(Of String)())
+    Assert.Equal({"R1", "R2"}, Items("m_cbRoutingList"))
     Assert.Equal("R1", Find("m_cbRoutingList").Text)
     Assert.Equal("Job A Routings ", Find("m_gbRoutings").Text)
   End Sub
@@ -100,7 +104,7 @@ Public Class Form1Tests
   <Fact>
   Public Sub CreateJobCreatesTheJobTypedIn()
     Assert.Equal({"Job created successfully!"}, CreateJob("Job A"))
-    Assert.Contains("Job A", CType(Find("m_cbJobList"), ComboBox).Items.Cast(Of String)())
+    Assert.Contains("Job A", Items("m_cbJobList"))
   End Sub
 
   <Fact>
@@ -126,7 +130,7 @@ Public Class Form1Tests
     jobs.SelectedIndex = 1
     CreateRouting("R2")
     jobs.SelectedIndex = 0
-    Assert.Equal({"R1"}, CType(Find("m_cbRoutingList"), ComboBox).Items.Cast(Of String)())
+    Assert.Equal({"R1"}, Items("m_cbRoutingList"))
     Assert.Equal("Job A Routings ", Find("m_gbRoutings").Text)
   End Sub
 
@@ -169,7 +173,7 @@ Public Class Form1Tests
     CreateRouting("R1")
     CreateRouting("R2")
     Assert.Empty(Press("m_bDeleteRouting"))
-    Assert.Equal({"R2"}, CType(Find("m_cbRoutingList"), ComboBox).Items.Cast(Of String)())
+    Assert.Equal({"R2"}, Items("m_cbRoutingList"))
   End Sub
 
   <Fact>
@@ -177,7 +181,7 @@ Public Class Form1Tests
     CreateJob("Job A")
     CreateJob("Job B")
     Assert.Empty(Press("m_bDeleteJob"))
-    Assert.Equal({"Job B"}, CType(Find("m_cbJobList"), ComboBox).Items.Cast(Of String)())
+    Assert.Equal({"Job B"}, Items("m_cbJobList"))
   End Sub
 
   <Fact>
