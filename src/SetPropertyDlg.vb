@@ -78,7 +78,7 @@ Public Class SetPropertyDlg
         ' increased text size. If the label is longer than 352 pixels,
         ' we decrease that length and add sixteen to the height (which is 16
         ' pixels for each 352 pixels of text)
-        nSizeIncrease = nLabelLength \ 352 * 16
+        nSizeIncrease = (nLabelLength \ 352) * 16
 
         ' Increase the size of the dialog appropriately
         m_lLabel.Size = New System.Drawing.Size(352, m_lLabel.Size.Height + nSizeIncrease)

@@ -142,6 +142,17 @@ Public Class Form1Tests
       Assert.Equal({"The property has been successfully set!"}, Press("m_bSet" & p(0), Fill("m_tbValue", p(3))))
       Assert.Equal({p(1) & " for job 'Job A' = " & p(3)}, Press("m_bGet" & p(0)))
     Next
+    ' A prompt too wide for one line wraps: the label grows to show it whole, and the value box moves down off it.
+    CreateJob("Nightly orders import from the regional warehouse database")
+    CType(Find("m_cbJobList"), ComboBox).SelectedIndex = 1
+    Dim fits As Boolean
+    Press("m_bSetDwordJobProp", Sub(dlg)
+                                  Dim label As Control = dlg.Controls.Find("m_lLabel", True)(0)
+                                  Dim textHeight As Integer = TextRenderer.MeasureText(label.Text, label.Font, New Drawing.Size(label.Width, 0), TextFormatFlags.WordBreak).Height
+                                  fits = textHeight <= label.Height AndAlso label.Top + textHeight <= dlg.Controls.Find("m_tbValue", True)(0).Top
+                                  dlg.Close()
+                                End Sub)
+    Assert.True(fits)
   End Sub
 
   <Fact>
