@@ -103,6 +103,8 @@ Public Class Form1
   Private Sub m_bDeleteAllJobs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_bDeleteAllJobs.Click
     Try
       jobManager.DeleteAllJobs()
+      UpdateJobList()
+      UpdateRoutingList(m_cbJobList.Text)
     Catch ex As System.Exception
       MessageBox.Show(ex.Message)
     End Try
@@ -113,6 +115,7 @@ Public Class Form1
       ' The job name is whatever Text the combo holds. That includes typed text or "<None>", and
       ' the adapter decides whether it is valid.
       jobManager.DeleteAllRoutings(m_cbJobList.Text)
+      UpdateRoutingList(m_cbJobList.Text)
     Catch ex As System.Exception
       MessageBox.Show(ex.Message)
     End Try
@@ -272,10 +275,10 @@ Public Class Form1
 
   Private Sub m_bDeleteJob_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_bDeleteJob.Click
     Try
-      ' The job list is refreshed only after a successful delete. The routing combo keeps its
-      ' entries until the job selection changes.
+      ' The job and routing lists are refreshed only after a successful delete.
       jobManager.DeleteJob(m_cbJobList.Text)
       UpdateJobList()
+      UpdateRoutingList(m_cbJobList.Text)
     Catch ex As System.Exception
       MessageBox.Show(ex.Message)
     End Try
