@@ -174,10 +174,9 @@ Public Class Form1
   End Sub
 
   ''' <summary>
-  ''' Despite its name, this is wired to SelectedIndexChanged. Picking another job therefore
-  ''' repopulates the routing combo for that job.
+  ''' Picking another job repopulates the routing combo for that job.
   ''' </summary>
-  Private Sub m_cbJobList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_cbJobList.SelectedIndexChanged
+  Private Sub m_cbJobList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_cbJobList.SelectedIndexChanged
     UpdateRoutingList(m_cbJobList.Text)
   End Sub
 
