@@ -194,12 +194,12 @@ Public Class Form1
   End Sub
 
   Private Sub m_bGetStringRoutingProp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_bGetStringRoutingProp.Click
-    Dim i As String
+    Dim strChannel As String
     Try
-      i = jobManager.GetStringRoutingProperty(m_cbJobList.Text, m_cbRoutingList.Text, "ChannelName")
-      ' i is a String here. If the adapter returns Nothing, i.ToString() throws and the Catch
-      ' shows that exception's message instead of the value.
-      MessageBox.Show("ChannelName for job '" & m_cbJobList.Text & "' and routing '" & m_cbRoutingList.Text & "' = " & i.ToString())
+      strChannel = jobManager.GetStringRoutingProperty(m_cbJobList.Text, m_cbRoutingList.Text, "ChannelName")
+      ' If the adapter returns Nothing, strChannel.ToString() throws and the Catch shows that
+      ' exception's message instead of the value.
+      MessageBox.Show("ChannelName for job '" & m_cbJobList.Text & "' and routing '" & m_cbRoutingList.Text & "' = " & strChannel.ToString())
     Catch ex As System.Exception
       MessageBox.Show(ex.Message)
     End Try
