@@ -135,8 +135,7 @@ Public Class SetPropertyDlg
 
     Private Sub m_bOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles m_bOK.Click
 
-        Dim bOK As Boolean = True
-        If (SetProperty() = bOK) Then
+        If SetProperty() Then
             Close()
         End If
         ' If we couldn't set the property, the user should be told why
